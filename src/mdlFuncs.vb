@@ -313,7 +313,7 @@ Module mdlFuncs
         sDate = Format(LngToDate(nDate), "MM/dd/yyyy")
         sTime = Format(LngToTime(nTime), "HH:mm:ss")
 
-        sDate = Format(sDate & " " & sTime, "MM/dd/yyyy HH:mm:ss")
+        sDate = sDate & " " & sTime
 
         Return sDate
     End Function
