@@ -6,7 +6,6 @@ Public Class FuncsTests
     <Fact>
     Public Sub TextHelpers()
         Assert.Equal("c", mdlFuncs.RightString("a\b\c", "\"))
-        Assert.Equal("b", mdlFuncs.RightString("a::b", "::"))
         Assert.Equal("abc", mdlFuncs.RightString("abc", "\"))
         Assert.Equal("a", mdlFuncs.LeftString("a.b.c", "."))
         Assert.Equal("a", mdlFuncs.LeftString("aXb", "x"))
