@@ -109,6 +109,7 @@ Public Class CResAgentInfo
         If Not oImage Is Nothing Then
             Dim bm = CType(oImage, System.Drawing.Bitmap)
             Dim cr = bm.GetPixel(0, 0)
+            bm.Dispose()
             Return cr
         End If
 

@@ -139,6 +139,8 @@ Module mdlFuncs
                 If InStr(IEStockCode, "-", CompareMethod.Text) > 0 Then
                     sText = Replace(IEStockCode, "-", "")
                     bExistDash = True
+                Else
+                    Return IEStockCode
                 End If
             Case Else
                 Return IEStockCode
@@ -310,7 +312,7 @@ Module mdlFuncs
     End Function
     Public Function MergeLngDateTime(nDate As Integer, nTime As Integer) As Date
         Dim sDate, sTime As String
-        sDate = Format(LngToDate(nDate), "MM/dd/yyyy")
+        sDate = Format(LngToDate(nDate), "yyyy-MM-dd")
         sTime = Format(LngToTime(nTime), "HH:mm:ss")
 
         sDate = sDate & " " & sTime

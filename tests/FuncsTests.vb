@@ -26,6 +26,7 @@ Public Class FuncsTests
         Assert.Equal("1234568", mdlFuncs.CalcStockLastChar("123456"))
         Assert.Equal("1234-5673", mdlFuncs.CalcStockLastChar("1234-567"))
         Assert.Equal("12345", mdlFuncs.CalcStockLastChar("12345"))
+        Assert.Equal("12345678", mdlFuncs.CalcStockLastChar("12345678"))
         Assert.Equal(3.0, mdlFuncs.MyRound(2.5, 0))
         Assert.Equal(0.0, mdlFuncs.SafeDiv(1, 0))
         Assert.True(mdlFuncs.ValueIsEmpty(Nothing))
@@ -40,6 +41,13 @@ Public Class FuncsTests
         Assert.Equal(10090500, mdlFuncs.TimeToLng(New Date(2013, 6, 16, 9, 5, 30)))
         Assert.Equal(New TimeSpan(9, 5, 0), mdlFuncs.LngToTime(10090500).TimeOfDay)
         Assert.Equal(New Date(2013, 6, 16, 9, 5, 0), mdlFuncs.MergeLngDateTime(20130616, 10090500))
+        Dim saved = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Assert.Equal(New Date(2013, 6, 16, 9, 5, 0), mdlFuncs.MergeLngDateTime(20130616, 10090500))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = saved
+        End Try
     End Sub
 
 End Class
