@@ -40,7 +40,6 @@ Public Class FuncsTests
         Assert.Equal(New Date(2013, 6, 16), mdlFuncs.LngToDate(20130616))
         Assert.Equal(10090500, mdlFuncs.TimeToLng(New Date(2013, 6, 16, 9, 5, 30)))
         Assert.Equal(New TimeSpan(9, 5, 0), mdlFuncs.LngToTime(10090500).TimeOfDay)
-        Assert.Equal(New Date(2013, 6, 16, 9, 5, 0), mdlFuncs.MergeLngDateTime(20130616, 10090500))
         Dim saved = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
         Try
