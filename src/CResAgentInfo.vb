@@ -107,9 +107,8 @@ Public Class CResAgentInfo
 
         Dim oImage = My.Resources.LeftTitleImg
         If Not oImage Is Nothing Then
-            Dim bm = CType(oImage, System.Drawing.Bitmap)
-            Dim cr = bm.GetPixel(0, 0)
-            bm.Dispose()
+            Dim cr = oImage.GetPixel(0, 0)
+            oImage.Dispose()
             Return cr
         End If
 

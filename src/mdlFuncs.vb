@@ -270,8 +270,7 @@ Module mdlFuncs
 
     '-----------------以下是MDBHelper的函数-------------------
     Public Function LBGetNetUser() As String
-        Dim user = WindowsIdentity.GetCurrent()
-        Dim uid = user.Name
+        Dim uid = WindowsIdentity.GetCurrent().Name
         uid = Replace(uid, "\", "_") '注意: Domain和机器名都不能有 _ 符号
         Return uid
 
@@ -280,8 +279,7 @@ Module mdlFuncs
     ''' The result is year*10000 + month*100 + day, which LngToDate reads back as YYYYMMDD.
     ''' </summary>
     Public Function DateToLng(dDateTime As Date) As Integer
-        Dim nDate = dDateTime.Year * 10000 + dDateTime.Month * 100 + dDateTime.Day
-        Return nDate
+        Return dDateTime.Year * 10000 + dDateTime.Month * 100 + dDateTime.Day
     End Function
     ''' <summary>
     ''' Expects exactly eight digits. Shorter values shift the month and day fields.
