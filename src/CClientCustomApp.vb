@@ -21,8 +21,7 @@ Public Class CClientCustomApp
 
         '安装软件功能
         InstallAppliction(oApp)
-        ' Nothing converts to False in a Boolean function.
-        Return Nothing
+        Return False
     End Function
 
     ''' <summary>
